@@ -18,7 +18,7 @@ Public Class Form1
         If chkTaskmanager.Checked = True Then
             EnableTaskManager()
         ElseIf chkMycomputer.Checked = True Then
-            createsht(My.Computer.FileSystem.SpecialDirectories.Programs, "My Computer")
+            createsht("::{20D04FE0-3AEA-1069-A2D8-08002B30309D}", "My Computer") ' The computer view has no folder path: the shell names it by its CLSID.
         ElseIf chkMydocuments.Checked = True Then
             createsht(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "My Documents")
         ElseIf chkRecyclebin.Checked = True Then

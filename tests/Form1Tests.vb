@@ -56,8 +56,13 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MyComputerBoxWritesADesktopLinkToTheComputerView()
+        FixSelected("chkMycomputer")
+        Assert.Equal("20d04fe0-3aea-1069-a2d8-08002b30309d", ReadLink(Path.Combine(Desktop, "My Computer.lnk"))("Shell folder identifier"))
+    End Sub
+
     <Theory>
-    <InlineData("chkMycomputer", "My Computer", "Programs")>
     <InlineData("chkMydocuments", "My Documents", "MyDocuments")>
     <InlineData("chkRecyclebin", "My Pictures", "MyPictures")>
     <InlineData("chkNetworkplaces", "My Music", "MyMusic")>

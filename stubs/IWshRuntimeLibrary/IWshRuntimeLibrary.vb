@@ -41,8 +41,10 @@ Namespace IWshRuntimeLibrary
         Public Property Description As String = "" Implements IWshShortcut.Description
 
         Public Sub Save() Implements IWshShortcut.Save
-            Const HasLinkInfo As Integer = &H2, HasName As Integer = &H4, HasWorkingDir As Integer = &H10, IsUnicode As Integer = &H80
-            Dim flags As Integer = HasLinkInfo Or IsUnicode
+            Const HasLinkTargetIDList As Integer = &H1, HasLinkInfo As Integer = &H2, HasName As Integer = &H4, HasWorkingDir As Integer = &H10, IsUnicode As Integer = &H80
+            ' A target such as "::{CLSID}" names a shell folder, which is kept as an ID list, not a path.
+            Dim shellFolder As Boolean = TargetPath.StartsWith("::")
+            Dim flags As Integer = If(shellFolder, HasLinkTargetIDList, HasLinkInfo) Or IsUnicode
             If Description <> "" Then flags = flags Or HasName
             If WorkingDirectory <> "" Then flags = flags Or HasWorkingDir
             Using w As New BinaryWriter(File.Create(FullName))
@@ -53,24 +55,35 @@ Namespace IWshRuntimeLibrary
                 w.Write(New Byte(35) {})
                 w.Write(1) ' SW_SHOWNORMAL
                 w.Write(New Byte(11) {})
-                ' LinkInfo: a 28-byte header, a VolumeID for a fixed drive with an empty label,
-                ' LocalBasePath (the target) and an empty CommonPathSuffix.
-                Dim basePath As Byte() = Encoding.Default.GetBytes(TargetPath & ChrW(0))
-                Const VolumeIDSize As Integer = 17
-                w.Write(&H1C + VolumeIDSize + basePath.Length + 1)
-                w.Write(&H1C)
-                w.Write(1) ' VolumeIDAndLocalBasePath
-                w.Write(&H1C)
-                w.Write(&H1C + VolumeIDSize)
-                w.Write(0)
-                w.Write(&H1C + VolumeIDSize + basePath.Length)
-                w.Write(VolumeIDSize)
-                w.Write(3) ' DRIVE_FIXED
-                w.Write(0)
-                w.Write(&H10)
-                w.Write(CByte(0))
-                w.Write(basePath)
-                w.Write(CByte(0))
+                If shellFolder Then
+                    ' LinkTargetIDList: one root folder item (size, type &H1F, the computer view's sort
+                    ' index &H50, then the CLSID), then the terminal ID.
+                    w.Write(CShort(22))
+                    w.Write(CShort(20))
+                    w.Write(CByte(&H1F))
+                    w.Write(CByte(&H50))
+                    w.Write(New Guid(TargetPath.Substring(2)).ToByteArray())
+                    w.Write(CShort(0))
+                Else
+                    ' LinkInfo: a 28-byte header, a VolumeID for a fixed drive with an empty label,
+                    ' LocalBasePath (the target) and an empty CommonPathSuffix.
+                    Dim basePath As Byte() = Encoding.Default.GetBytes(TargetPath & ChrW(0))
+                    Const VolumeIDSize As Integer = 17
+                    w.Write(&H1C + VolumeIDSize + basePath.Length + 1)
+                    w.Write(&H1C)
+                    w.Write(1) ' VolumeIDAndLocalBasePath
+                    w.Write(&H1C)
+                    w.Write(&H1C + VolumeIDSize)
+                    w.Write(0)
+                    w.Write(&H1C + VolumeIDSize + basePath.Length)
+                    w.Write(VolumeIDSize)
+                    w.Write(3) ' DRIVE_FIXED
+                    w.Write(0)
+                    w.Write(&H10)
+                    w.Write(CByte(0))
+                    w.Write(basePath)
+                    w.Write(CByte(0))
+                End If
                 ' StringData, in the order the format gives, then the terminal block.
                 For Each text As String In {Description, WorkingDirectory}
                     If text <> "" Then
