@@ -23,8 +23,8 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.btnRepairwizard = New System.Windows.Forms.Button()
-        Me.chkNetworkplaces = New System.Windows.Forms.CheckBox()
-        Me.chkRecyclebin = New System.Windows.Forms.CheckBox()
+        Me.chkMymusic = New System.Windows.Forms.CheckBox()
+        Me.chkMypictures = New System.Windows.Forms.CheckBox()
         Me.chkMydocuments = New System.Windows.Forms.CheckBox()
         Me.chkMycomputer = New System.Windows.Forms.CheckBox()
         Me.chkTaskmanager = New System.Windows.Forms.CheckBox()
@@ -45,27 +45,27 @@ Partial Class Form1
         Me.btnRepairwizard.Text = "Fix Selected"
         Me.btnRepairwizard.UseVisualStyleBackColor = False
         '
-        'chkNetworkplaces
+        'chkMymusic
         '
-        Me.chkNetworkplaces.AutoSize = True
-        Me.chkNetworkplaces.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkNetworkplaces.Location = New System.Drawing.Point(110, 190)
-        Me.chkNetworkplaces.Name = "chkNetworkplaces"
-        Me.chkNetworkplaces.Size = New System.Drawing.Size(302, 20)
-        Me.chkNetworkplaces.TabIndex = 13
-        Me.chkNetworkplaces.Text = """My Music"" icon is no longer displayed"
-        Me.chkNetworkplaces.UseVisualStyleBackColor = True
+        Me.chkMymusic.AutoSize = True
+        Me.chkMymusic.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkMymusic.Location = New System.Drawing.Point(110, 190)
+        Me.chkMymusic.Name = "chkMymusic"
+        Me.chkMymusic.Size = New System.Drawing.Size(302, 20)
+        Me.chkMymusic.TabIndex = 13
+        Me.chkMymusic.Text = """My Music"" icon is no longer displayed"
+        Me.chkMymusic.UseVisualStyleBackColor = True
         '
-        'chkRecyclebin
+        'chkMypictures
         '
-        Me.chkRecyclebin.AutoSize = True
-        Me.chkRecyclebin.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkRecyclebin.Location = New System.Drawing.Point(110, 156)
-        Me.chkRecyclebin.Name = "chkRecyclebin"
-        Me.chkRecyclebin.Size = New System.Drawing.Size(318, 20)
-        Me.chkRecyclebin.TabIndex = 12
-        Me.chkRecyclebin.Text = """My Pictures"" icon is no longer displayed"
-        Me.chkRecyclebin.UseVisualStyleBackColor = True
+        Me.chkMypictures.AutoSize = True
+        Me.chkMypictures.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkMypictures.Location = New System.Drawing.Point(110, 156)
+        Me.chkMypictures.Name = "chkMypictures"
+        Me.chkMypictures.Size = New System.Drawing.Size(318, 20)
+        Me.chkMypictures.TabIndex = 12
+        Me.chkMypictures.Text = """My Pictures"" icon is no longer displayed"
+        Me.chkMypictures.UseVisualStyleBackColor = True
         '
         'chkMydocuments
         '
@@ -106,8 +106,8 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(592, 392)
         Me.Controls.Add(Me.btnRepairwizard)
-        Me.Controls.Add(Me.chkNetworkplaces)
-        Me.Controls.Add(Me.chkRecyclebin)
+        Me.Controls.Add(Me.chkMymusic)
+        Me.Controls.Add(Me.chkMypictures)
         Me.Controls.Add(Me.chkMydocuments)
         Me.Controls.Add(Me.chkMycomputer)
         Me.Controls.Add(Me.chkTaskmanager)
@@ -119,8 +119,8 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents btnRepairwizard As System.Windows.Forms.Button
-    Friend WithEvents chkNetworkplaces As System.Windows.Forms.CheckBox
-    Friend WithEvents chkRecyclebin As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMymusic As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMypictures As System.Windows.Forms.CheckBox
     Friend WithEvents chkMydocuments As System.Windows.Forms.CheckBox
     Friend WithEvents chkMycomputer As System.Windows.Forms.CheckBox
     Friend WithEvents chkTaskmanager As System.Windows.Forms.CheckBox

@@ -21,9 +21,9 @@ Public Class Form1
             createsht("::{20D04FE0-3AEA-1069-A2D8-08002B30309D}", "My Computer") ' The computer view has no folder path: the shell names it by its CLSID.
         ElseIf chkMydocuments.Checked = True Then
             createsht(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "My Documents")
-        ElseIf chkRecyclebin.Checked = True Then
+        ElseIf chkMypictures.Checked = True Then
             createsht(My.Computer.FileSystem.SpecialDirectories.MyPictures, "My Pictures")
-        ElseIf chkNetworkplaces.Checked = True Then
+        ElseIf chkMymusic.Checked = True Then
             createsht(My.Computer.FileSystem.SpecialDirectories.MyMusic, "My Music")
         End If
     End Sub

@@ -64,8 +64,8 @@ Public Class Form1Tests
 
     <Theory>
     <InlineData("chkMydocuments", "My Documents", "MyDocuments")>
-    <InlineData("chkRecyclebin", "My Pictures", "MyPictures")>
-    <InlineData("chkNetworkplaces", "My Music", "MyMusic")>
+    <InlineData("chkMypictures", "My Pictures", "MyPictures")>
+    <InlineData("chkMymusic", "My Music", "MyMusic")>
     Public Sub ShortcutBoxWritesADesktopLinkToItsFolder(box As String, name As String, folder As String)
         FixSelected(box)
         Assert.Equal(GetType(SpecialDirectories).GetProperty(folder).GetValue(Nothing), ReadLink(Path.Combine(Desktop, name & ".lnk"))("Local path"))
@@ -73,7 +73,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub OnlyTheFirstTickedBoxInFormOrderActs()
-        FixSelected("chkNetworkplaces", "chkMydocuments")
+        FixSelected("chkMymusic", "chkMydocuments")
         Assert.Equal({Path.Combine(Desktop, "My Documents.lnk")}, Directory.GetFiles(Desktop))
         Assert.Null(Registry.CurrentUser.OpenSubKey(PolicyKey))
     End Sub
