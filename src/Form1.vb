@@ -18,13 +18,13 @@ Public Class Form1
         If chkTaskmanager.Checked = True Then
             EnableTaskManager()
         ElseIf chkMycomputer.Checked = True Then
-            createsht("::{20D04FE0-3AEA-1069-A2D8-08002B30309D}", "My Computer") ' The computer view has no folder path: the shell names it by its CLSID.
+            CreateDesktopShortcut("::{20D04FE0-3AEA-1069-A2D8-08002B30309D}", "My Computer") ' The computer view has no folder path: the shell names it by its CLSID.
         ElseIf chkMydocuments.Checked = True Then
-            createsht(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "My Documents")
+            CreateDesktopShortcut(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "My Documents")
         ElseIf chkMypictures.Checked = True Then
-            createsht(My.Computer.FileSystem.SpecialDirectories.MyPictures, "My Pictures")
+            CreateDesktopShortcut(My.Computer.FileSystem.SpecialDirectories.MyPictures, "My Pictures")
         ElseIf chkMymusic.Checked = True Then
-            createsht(My.Computer.FileSystem.SpecialDirectories.MyMusic, "My Music")
+            CreateDesktopShortcut(My.Computer.FileSystem.SpecialDirectories.MyMusic, "My Music")
         End If
     End Sub
     Private Sub EnableTaskManager()
@@ -45,15 +45,15 @@ Public Class Form1
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Registry Error!")
         End Try
     End Sub
-    Public Sub CreateShortcutInStartUp(ByVal Descrip As String, ByVal iconpath As String)
+    Public Sub CreateShortcutInStartUp(ByVal Descrip As String, ByVal name As String)
 
         Dim WshShell As New IWshRuntimeLibrary.WshShell
         Dim MyShortcut As IWshRuntimeLibrary.IWshShortcut
         Dim DeskTopdir As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)
 
-        ' If iconpath is "Docs", the file becomes Desktop\Docs.lnk, and its target is MyDocuments
+        ' If name is "Docs", the file becomes Desktop\Docs.lnk, and its target is MyDocuments
         ' whatever is passed.
-        MyShortcut = CType(WshShell.CreateShortcut(Path.Combine(DeskTopdir, iconpath) & ".lnk"), IWshRuntimeLibrary.IWshShortcut)
+        MyShortcut = CType(WshShell.CreateShortcut(Path.Combine(DeskTopdir, name) & ".lnk"), IWshRuntimeLibrary.IWshShortcut)
 
         MyShortcut.TargetPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         MyShortcut.WorkingDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
@@ -61,12 +61,12 @@ Public Class Form1
         MyShortcut.Save()
     End Sub
 
-    Sub createsht(ByVal path As String, ByVal names As String)
+    Sub CreateDesktopShortcut(ByVal path As String, ByVal name As String)
         Dim Wshell As New IWshRuntimeLibrary.WshShellClass
         Dim DeskTopdir As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
-        ' If names is "My Music", the file becomes "<desktop>\My Music.lnk".
-        Dim shotcut As IWshRuntimeLibrary.IWshShortcut = Wshell.CreateShortcut(DeskTopdir & "\" & names & ".lnk")
-        shotcut.TargetPath = path
-        shotcut.Save()
+        ' If name is "My Music", the file becomes "<desktop>\My Music.lnk".
+        Dim shortcut As IWshRuntimeLibrary.IWshShortcut = Wshell.CreateShortcut(DeskTopdir & "\" & name & ".lnk")
+        shortcut.TargetPath = path
+        shortcut.Save()
     End Sub
 End Class
