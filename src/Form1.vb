@@ -53,7 +53,7 @@ Public Class Form1
 
         ' If name is "Docs", the file becomes Desktop\Docs.lnk, and its target is MyDocuments
         ' whatever is passed.
-        MyShortcut = CType(WshShell.CreateShortcut(Path.Combine(DeskTopdir, name) & ".lnk"), IWshRuntimeLibrary.IWshShortcut)
+        MyShortcut = WshShell.CreateShortcut(Path.Combine(DeskTopdir, name) & ".lnk")
 
         MyShortcut.TargetPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         MyShortcut.WorkingDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
