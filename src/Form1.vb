@@ -29,14 +29,14 @@ Public Class Form1
     End Sub
     Private Sub EnableTaskManager()
         Dim TaskRegKey As Microsoft.Win32.RegistryKey
-        Dim TaskName As String
+        Dim TaskKeyName As String
         Dim DisableValue As String
         DisableValue = "0"
-        TaskName = "Software\Microsoft\Windows\CurrentVersion\Policies\System"
+        TaskKeyName = "Software\Microsoft\Windows\CurrentVersion\Policies\System"
         Try
             ' CreateSubKey opens the key if it already exists and creates it if not, so this also
             ' works when no policy key is present.
-            TaskRegKey = Registry.CurrentUser.CreateSubKey(TaskName)
+            TaskRegKey = Registry.CurrentUser.CreateSubKey(TaskKeyName)
             ' Because a String is passed, SetValue stores a text value rather than a number.
             TaskRegKey.SetValue("DisableTaskMgr", DisableValue)
             TaskRegKey.Close()
